@@ -10,8 +10,8 @@ Public Class frm100PercentStackedColumn
     Private Sub cmd100PercentStackedColumn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmd100PercentStackedColumn.Click
         Dim i As Integer
         Dim j As Integer
-        Dim arrs() As Object
-        Dim allData() As Object
+        Dim categoryNames() As Object
+        Dim categoryValues() As Object
 
 
         ' Clearing first is required because every row value below is derived from Rows.Count. The
@@ -65,16 +65,16 @@ Public Class frm100PercentStackedColumn
             Val(DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(i - 1).Value) * 2
         Next i
         ' The four year headers become the category labels shared by every series.
-        ReDim arrs(3)
+        ReDim categoryNames(3)
         For i = 0 To 3
-            arrs(i) = DataGridView1.Columns(i + 1).HeaderText.ToString
+            categoryNames(i) = DataGridView1.Columns(i + 1).HeaderText.ToString
         Next i
-        ReDim allData(3)
+        ReDim categoryValues(3)
         ' Clearing the chart space lets a redraw replace the old chart, so Charts(0) is always the
         ' chart just added.
         AxChartSpace1.Clear()
         AxChartSpace1.Charts().Add()
-        Dim myChartAssignment As Object = AxChartSpace1.Constants
+        Dim chartConstants As Object = AxChartSpace1.Constants
 
         ' Five series are added, one per data row. The loop below indexes them by row, so the two
         ' counts must match.
@@ -89,16 +89,16 @@ Public Class frm100PercentStackedColumn
         AxChartSpace1.Charts(0).PlotArea.Interior.Color = "White"
         ' Stopping at Count - 2 leaves out the empty new-row slot.
         For j = 0 To DataGridView1.Rows.Count - 2
-            AxChartSpace1.Charts(0).SeriesCollection(j).SetData(myChartAssignment.chDimCategories, _
-                                                                    myChartAssignment.chDataLiteral, arrs)
+            AxChartSpace1.Charts(0).SeriesCollection(j).SetData(chartConstants.chDimCategories, _
+                                                                    chartConstants.chDataLiteral, categoryNames)
             For i = 1 To DataGridView1.Columns.Count - 1
-                allData(i - 1) = Val(DataGridView1.Rows(j).Cells(i).Value)
-                If allData(i - 1) > max Then
-                    max = allData(i - 1)
+                categoryValues(i - 1) = Val(DataGridView1.Rows(j).Cells(i).Value)
+                If categoryValues(i - 1) > max Then
+                    max = categoryValues(i - 1)
                 End If
             Next i
-            AxChartSpace1.Charts(0).SeriesCollection(j).SetData(myChartAssignment.chDimValues, _
-                                                                    myChartAssignment.chDataLiteral, allData)
+            AxChartSpace1.Charts(0).SeriesCollection(j).SetData(chartConstants.chDimValues, _
+                                                                    chartConstants.chDataLiteral, categoryValues)
             ' The row name becomes the series caption shown in the legend.
             AxChartSpace1.Charts(0).SeriesCollection(j).Caption = DataGridView1.Rows(j).Cells(0).Value
         Next j
@@ -117,7 +117,7 @@ Public Class frm100PercentStackedColumn
         End If
         AxChartSpace1.Charts(0).HasLegend = True
 
-        AxChartSpace1.Charts(0).Axes(myChartAssignment.chAxisPositionBottom).MajorTickMarks = 3
+        AxChartSpace1.Charts(0).Axes(chartConstants.chAxisPositionBottom).MajorTickMarks = 3
         AxChartSpace1.Charts(0).Axes(0).HasTitle = True
         AxChartSpace1.Charts(0).Axes(0).Title.Caption = "Time Range"
         AxChartSpace1.Charts(0).Axes(0).Title.Font.Name = "Arial"

@@ -19,8 +19,8 @@ Public Class frmStackedColumn
         DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(1).Value = CInt(Val(DataGridView1.Columns(1).HeaderText) / Val(DataGridView1.Rows.Count))
 
         ' Each later year doubles the year before: 1002, 2004, 4008, 8016.
-        For z As Integer = 2 To 4
-            DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(z).Value = Val(DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(z - 1).Value) * 2
+        For i As Integer = 2 To 4
+            DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(i).Value = Val(DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(i - 1).Value) * 2
         Next
 
         DataGridView1.Rows.Add()
@@ -29,8 +29,8 @@ Public Class frmStackedColumn
         'Data
         DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(1).Value = CInt(Val(DataGridView1.Columns(1).HeaderText) / Val(DataGridView1.Rows.Count))
 
-        For z As Integer = 2 To 4
-            DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(z).Value = Val(DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(z - 1).Value) * 2
+        For i As Integer = 2 To 4
+            DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(i).Value = Val(DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(i - 1).Value) * 2
         Next
 
         DataGridView1.Rows.Add()
@@ -39,8 +39,8 @@ Public Class frmStackedColumn
         'Data
         DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(1).Value = CInt(Val(DataGridView1.Columns(1).HeaderText) / Val(DataGridView1.Rows.Count))
 
-        For z As Integer = 2 To 4
-            DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(z).Value = Val(DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(z - 1).Value) * 2
+        For i As Integer = 2 To 4
+            DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(i).Value = Val(DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(i - 1).Value) * 2
         Next
 
         DataGridView1.Rows.Add()
@@ -49,8 +49,8 @@ Public Class frmStackedColumn
         'Data
         DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(1).Value = CInt(Val(DataGridView1.Columns(1).HeaderText) / Val(DataGridView1.Rows.Count))
 
-        For z As Integer = 2 To 4
-            DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(z).Value = Val(DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(z - 1).Value) * 2
+        For i As Integer = 2 To 4
+            DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(i).Value = Val(DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(i - 1).Value) * 2
         Next
 
         DataGridView1.Rows.Add()
@@ -59,16 +59,16 @@ Public Class frmStackedColumn
         'Data
         DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(1).Value = CInt(Val(DataGridView1.Columns(1).HeaderText) / Val(DataGridView1.Rows.Count))
 
-        For z As Integer = 2 To 4
-            DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(z).Value = Val(DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(z - 1).Value) * 2
+        For i As Integer = 2 To 4
+            DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(i).Value = Val(DataGridView1.Rows(DataGridView1.Rows.Count - 2).Cells(i - 1).Value) * 2
         Next
 
-        Dim axis(3) As Object
-        For d2 As Integer = 0 To 3
-            axis(d2) = DataGridView1.Columns(d2 + 1).HeaderText.ToString
+        Dim categoryNames(3) As Object
+        For i As Integer = 0 To 3
+            categoryNames(i) = DataGridView1.Columns(i + 1).HeaderText.ToString
         Next
 
-        Dim v(3) As Object
+        Dim categoryValues(3) As Object
         Dim chartConstants As Object
 
         ' Clearing first makes the new chart index 0 and stops series piling up on each redraw.
@@ -88,22 +88,22 @@ Public Class frmStackedColumn
 
         AxChartSpace1.Charts(0).PlotArea.Interior.Color = "White"
 
-        ' Stops at Rows.Count - 2 to skip the blank new-row line. Row d1 fills series d1, so there
+        ' Stops at Rows.Count - 2 to skip the blank new-row line. Row i fills series i, so there
         ' must be as many series added above as filled rows.
-        For d1 As Integer = 0 To DataGridView1.Rows.Count - 2
+        For i As Integer = 0 To DataGridView1.Rows.Count - 2
             'Add data values to the series.
-            AxChartSpace1.Charts(0).SeriesCollection(d1).SetData(chartConstants.chDimCategories, chartConstants.chDataLiteral, axis)
+            AxChartSpace1.Charts(0).SeriesCollection(i).SetData(chartConstants.chDimCategories, chartConstants.chDataLiteral, categoryNames)
 
-            ' v holds exactly four values, so another year column also needs a larger v and axis.
-            For d2 As Integer = 1 To DataGridView1.Columns.Count - 1
-                v(d2 - 1) = Val(DataGridView1.Rows(d1).Cells(d2).Value)
+            ' categoryValues holds exactly four values, so another year column also needs larger arrays.
+            For j As Integer = 1 To DataGridView1.Columns.Count - 1
+                categoryValues(j - 1) = Val(DataGridView1.Rows(i).Cells(j).Value)
             Next
 
-            AxChartSpace1.Charts(0).SeriesCollection(d1).SetData(chartConstants.chDimValues, chartConstants.chDataLiteral, v)
-            AxChartSpace1.Charts(0).SeriesCollection(d1).Caption = DataGridView1.Rows(d1).Cells(0).Value
+            AxChartSpace1.Charts(0).SeriesCollection(i).SetData(chartConstants.chDimValues, chartConstants.chDataLiteral, categoryValues)
+            AxChartSpace1.Charts(0).SeriesCollection(i).Caption = DataGridView1.Rows(i).Cells(0).Value
             ' The last year is each site's largest value, so the sum is the tallest stack: 8016 +
             ' 5344 + 4008 + 3208 + 2672 = 23248.
-            xMax = xMax + Val(DataGridView1.Rows(d1).Cells(4).Value)
+            xMax = xMax + Val(DataGridView1.Rows(i).Cells(4).Value)
 
         Next
 
