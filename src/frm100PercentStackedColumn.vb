@@ -67,7 +67,7 @@ Public Class frm100PercentStackedColumn
         ' The four year headers become the category labels shared by every series.
         ReDim categoryNames(3)
         For i = 0 To 3
-            categoryNames(i) = DataGridView1.Columns(i + 1).HeaderText.ToString
+            categoryNames(i) = DataGridView1.Columns(i + 1).HeaderText
         Next i
         ReDim categoryValues(3)
         ' Clearing the chart space lets a redraw replace the old chart, so Charts(0) is always the

@@ -50,7 +50,7 @@ Public Class frmSimpleColumn
         ' value columns.
         Dim strCategoryName(3) As Object
         For i = 0 To 3
-            strCategoryName(i) = Me.DataGridView1.Columns(i + 1).HeaderText.ToString
+            strCategoryName(i) = Me.DataGridView1.Columns(i + 1).HeaderText
         Next
 
         Dim strCategoryValue(3) As Object
@@ -116,7 +116,7 @@ Public Class frmSimpleColumn
             If Me.cboChartType.Text = "3D" Then
                 ' Only 3D changes the type. Because the chart is rebuilt from scratch, choosing
                 ' Simple again gets the type of a new chart.
-                .Charts(0).Type = CType(46, Microsoft.Office.Interop.Owc11.ChartChartTypeEnum)
+                .Charts(0).Type = 46
             End If
             .Charts(0).HasLegend = True
             ' The axis top is the largest value, 8016 with the sample data, giving a major unit of

@@ -65,7 +65,7 @@ Public Class frmStackedColumn
 
         Dim categoryNames(3) As Object
         For i As Integer = 0 To 3
-            categoryNames(i) = DataGridView1.Columns(i + 1).HeaderText.ToString
+            categoryNames(i) = DataGridView1.Columns(i + 1).HeaderText
         Next
 
         Dim categoryValues(3) As Object
